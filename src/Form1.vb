@@ -9,7 +9,7 @@ Public Class Form1
         WebBrowser.Navigate(urltxt.Text)
     End Sub
 
-    Private Sub Buttonsr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonsr.Click
+    Private Sub Buttonsr_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonsr.Click, buttonrefresh.Click
         If Buttonsr.Text = "Stop" Then
             WebBrowser.Stop()
         ElseIf Buttonsr.Text = "Refresh" Then
