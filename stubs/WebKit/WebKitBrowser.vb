@@ -44,8 +44,8 @@ Public Class WebKitBrowser
     End Sub
 
     Private Sub Open(ByVal address As String)
-        RaiseEvent Navigating(Me, New WebBrowserNavigatingEventArgs(Url, ""))
         Url = New Uri(address, UriKind.RelativeOrAbsolute)
+        RaiseEvent Navigating(Me, New WebBrowserNavigatingEventArgs(Url, ""))
         DocumentText = ""
         DocumentTitle = ""
         Try
@@ -62,7 +62,7 @@ Public Class WebKitBrowser
                     RaiseEvent DownloadBegin(Me, e)
                 End If
             End Using
-        Catch ex As Exception When TypeOf ex Is Net.WebException OrElse TypeOf ex Is InvalidOperationException OrElse TypeOf ex Is IOException
+        Catch ex As Net.WebException
         End Try
         RaiseEvent DocumentTitleChanged(Me, EventArgs.Empty)
         RaiseEvent DocumentCompleted(Me, New WebBrowserDocumentCompletedEventArgs(Url))
