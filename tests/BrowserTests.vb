@@ -87,6 +87,7 @@ Public Class BrowserTests
         Using answer As New Timer With {.Interval = 200}
             AddHandler answer.Tick, Sub()
                                         Dim box As Form = Application.OpenForms.Cast(Of Form)().Last()
+                                        ' Mono's message box keeps its text in msgbox_text.
                                         question = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)
                                         box.DialogResult = DialogResult.No
                                     End Sub
