@@ -23,19 +23,19 @@ Public Class Form1
 
     Private Sub buttonsearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Buttonsearch.Click
         If Form3.CheckBox1.Checked = True Then
-            WebBrowser.Navigate("http://www.google.com/search?hl=en&source=hp&q=" + searchtxt.Text)
+            WebBrowser.Navigate("http://www.google.com/search?hl=en&source=hp&q=" + Uri.EscapeDataString(searchtxt.Text))
         End If
         If Form3.CheckBox2.Checked = True Then
-            WebBrowser.Navigate("http://search.yahoo.com/search;_ylt=As95cVn4Bx.jsU4i.ObN0k2bvZx4?p=" + searchtxt.Text)
+            WebBrowser.Navigate("http://search.yahoo.com/search;_ylt=As95cVn4Bx.jsU4i.ObN0k2bvZx4?p=" + Uri.EscapeDataString(searchtxt.Text))
         End If
         If Form3.CheckBox3.Checked = True Then
-            WebBrowser.Navigate("http://www.bing.com/search?q=" + searchtxt.Text)
+            WebBrowser.Navigate("http://www.bing.com/search?q=" + Uri.EscapeDataString(searchtxt.Text))
         End If
         If Form3.CheckBox4.Checked = True Then
-            WebBrowser.Navigate("http://en.wikipedia.org/wiki/Special:Search?search=" + searchtxt.Text)
+            WebBrowser.Navigate("http://en.wikipedia.org/wiki/Special:Search?search=" + Uri.EscapeDataString(searchtxt.Text))
         End If
         If Form3.CheckBox5.Checked = True Then
-            WebBrowser.Navigate("http://www.youtube.com/results?search_query=" + searchtxt.Text)
+            WebBrowser.Navigate("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(searchtxt.Text))
         End If
 
     End Sub
@@ -79,19 +79,19 @@ Public Class Form1
     Private Sub searchtxt_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles searchtxt.KeyDown
         If e.KeyCode = Keys.Enter Then
             If Form3.CheckBox1.Checked = True Then
-                WebBrowser.Navigate("http://www.google.com/search?hl=en&source=hp&q=" + searchtxt.Text)
+                WebBrowser.Navigate("http://www.google.com/search?hl=en&source=hp&q=" + Uri.EscapeDataString(searchtxt.Text))
             End If
             If Form3.CheckBox2.Checked = True Then
-                WebBrowser.Navigate("http://search.yahoo.com/search;_ylt=As95cVn4Bx.jsU4i.ObN0k2bvZx4?p=" + searchtxt.Text)
+                WebBrowser.Navigate("http://search.yahoo.com/search;_ylt=As95cVn4Bx.jsU4i.ObN0k2bvZx4?p=" + Uri.EscapeDataString(searchtxt.Text))
             End If
             If Form3.CheckBox3.Checked = True Then
-                WebBrowser.Navigate("http://www.bing.com/search?q=" + searchtxt.Text)
+                WebBrowser.Navigate("http://www.bing.com/search?q=" + Uri.EscapeDataString(searchtxt.Text))
             End If
             If Form3.CheckBox4.Checked = True Then
-                WebBrowser.Navigate("http://en.wikipedia.org/wiki/Special:Search?search=" + searchtxt.Text)
+                WebBrowser.Navigate("http://en.wikipedia.org/wiki/Special:Search?search=" + Uri.EscapeDataString(searchtxt.Text))
             End If
             If Form3.CheckBox5.Checked = True Then
-                WebBrowser.Navigate("http://www.youtube.com/results?search_query=" + searchtxt.Text)
+                WebBrowser.Navigate("http://www.youtube.com/results?search_query=" + Uri.EscapeDataString(searchtxt.Text))
             End If
 
         End If

@@ -116,12 +116,12 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub SearchesGoogleByButtonAndByEnter()
-        main.searchtxt.Text = "cats"
+        main.searchtxt.Text = "R&B #1+2"
         main.Buttonsearch.PerformClick()
-        Assert.Equal("http://www.google.com/search?hl=en&source=hp&q=cats", main.urltxt.Text)
+        Assert.Equal("http://www.google.com/search?hl=en&source=hp&q=R%26B%20%231%2B2", main.urltxt.Text)
         main.WebBrowser.Navigate(home)
         Raise(main.searchtxt, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Assert.Equal("http://www.google.com/search?hl=en&source=hp&q=cats", main.urltxt.Text)
+        Assert.Equal("http://www.google.com/search?hl=en&source=hp&q=R%26B%20%231%2B2", main.urltxt.Text)
     End Sub
 
     <Fact>
