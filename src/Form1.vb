@@ -57,7 +57,7 @@ Public Class Form1
 
     Private Sub WebBrowser_DownloadBegin(ByVal sender As Object, ByVal e As WebKit.FileDownloadBeginEventArgs) Handles WebBrowser.DownloadBegin
 
-        Dim downloadPath As String = e.Download.FilePath.ToString
+        Dim downloadPath As String = e.Download.FilePath
         If MessageBox.Show("Do you want to open " & downloadPath & "?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
             Process.Start(downloadPath)
         End If
