@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' One test a job, each through the main window as the program creates and shows it, on pages written to a temp folder.
+' Each test works the main window as the program creates and shows it, on pages written to a temp folder.
 Public Class BrowserTests
     Implements IDisposable
 
